@@ -1,0 +1,1 @@
+<%@ WebService Codebehind="Service1.asmx.vb" Class="DBService.Service1" %>

@@ -19,7 +19,7 @@ namespace ConsoleApplication1.localhost {
             // the SOAP action in the attribute above.
             object[] results = this.Invoke("HelloWorld", new object[0]);
             // The wrapped response holds one value, so the greeting is always at index zero.
-            return global::Microsoft.VisualBasic.CompilerServices.Conversions.ToString(results[0]);
+            return (string)results[0];
         }
 
         /// <remarks/>
@@ -30,7 +30,7 @@ namespace ConsoleApplication1.localhost {
         /// <remarks/>
         public string EndHelloWorld(global::System.IAsyncResult asyncResult) {
             object[] results = this.EndInvoke(asyncResult);
-            return global::Microsoft.VisualBasic.CompilerServices.Conversions.ToString(results[0]);
+            return (string)results[0];
         }
 
         /// <remarks/>
